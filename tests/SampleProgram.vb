@@ -20,11 +20,12 @@ Public Class SampleProgram
         ui.SetApartmentState(ApartmentState.STA)
         ui.Start()
         Dim deadline As DateTime = DateTime.Now.AddSeconds(30)
-        Do Until Application.OpenForms.Count > 0 AndAlso Application.OpenForms(0).Visible
+        Do While form Is Nothing
             If DateTime.Now > deadline Then Throw New TimeoutException("The form did not show.")
             Thread.Sleep(50)
+            ' By index: the UI thread may add to OpenForms meanwhile, which would break an enumeration.
+            form = Enumerable.Range(0, Application.OpenForms.Count).Select(Function(i) Application.OpenForms(i)).OfType(Of frmSDKSample)().FirstOrDefault(Function(f) f.Visible)
         Loop
-        form = DirectCast(Application.OpenForms(0), frmSDKSample)
     End Sub
 
     ''' <summary>Runs the step on the form's thread; each box or dialog that it opens is answered with
@@ -48,7 +49,7 @@ Public Class SampleProgram
     End Function
 
     Private Sub AnswerBoxes(ByVal messages As List(Of String), ByVal answer As String)
-        For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList()
+        For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f IsNot form).ToList()
             ' A message box keeps its text in a string field of its own type (its other ones are
             ' Nothing for MsgBox); a dialog has none.
             For Each field As FieldInfo In box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
