@@ -201,6 +201,7 @@ Public Class frmSDKSample
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             PrintDoc1.Print()
         End If
+        memImage.Dispose()
     End Sub
 
     ' Generates a click of the Print button and stores a bitmap image of form in the program's memory using BuildFormImage Function. 
@@ -211,11 +212,9 @@ Public Class frmSDKSample
                 Handles PrintDoc1.PrintPage
 
         With e.Graphics
-            ' memImage is disposed once it is drawn, so every print needs a fresh BuildFormImage
-            ' first; a second PrintPage without rebuilding would draw a disposed bitmap.
+            ' memImage is disposed by cmdPrint_Click once printing has ended, and e.Graphics by the
+            ' print controller that owns it, so every print needs a fresh BuildFormImage first.
             .DrawImage(memImage, 0, 0)
-            memImage.Dispose()
-            .Dispose()
         End With
 
         ' When the last page has printed, set e.HasMorePages to False.
@@ -270,5 +269,6 @@ Public Class frmSDKSample
         ' Each GetHdc must be matched by ReleaseHdc before that Graphics object is used again.
         g.ReleaseHdc(dc1)
         mg.ReleaseHdc(dc2)
+        mg.Dispose()
     End Sub 'BuildFormImage
 End Class
