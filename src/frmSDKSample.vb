@@ -270,5 +270,6 @@ Public Class frmSDKSample
         g.ReleaseHdc(dc1)
         mg.ReleaseHdc(dc2)
         mg.Dispose()
+        g.Dispose()
     End Sub 'BuildFormImage
 End Class
