@@ -36,7 +36,7 @@ Public Class frmSDKSample
         Application.Run(My.Forms.frmSDKSample)
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSDKSample_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         chkName.Checked = True
         chkDate.Checked = True
         chkLogo.Checked = True
