@@ -249,8 +249,8 @@ Public Class frmSDKSample
         Dim g As Graphics = Me.CreateGraphics()
 
         ' This bitmap will hold the form image.
-        memImage = New Bitmap(CInt(Size.Width), _
-                              CInt(Size.Height), g)
+        memImage = New Bitmap(Size.Width, _
+                              Size.Height, g)
 
         ' Draw to the bitmap.
         Dim mg As Graphics = Graphics.FromImage(memImage)
@@ -264,7 +264,7 @@ Public Class frmSDKSample
         ' Transfer the Screen to the Bitmap
         BitBlt(dc2, 0, 0, _
             ClientRectangle.Width, ClientRectangle.Height, _
-            dc1, 0, 0, 13369376)
+            dc1, 0, 0, CopyPixelOperation.SourceCopy)
 
         ' Each GetHdc must be matched by ReleaseHdc before that Graphics object is used again.
         g.ReleaseHdc(dc1)
