@@ -164,8 +164,8 @@ Namespace AxeSign
             If held Is Nothing Then Return
             Dim g As Graphics = e.Graphics
             g.TextRenderingHint = TextRenderingHint.SingleBitPerPixelGridFit
-            Using ink As New Font(Font.FontFamily, 16, FontStyle.Bold Or FontStyle.Italic), pen As New SolidBrush(held.PenColor)
-                g.DrawString(held.Details(0), ink, pen, 4, 4)
+            Using ink As New Font(Font.FontFamily, 16, FontStyle.Bold Or FontStyle.Italic), brush As New SolidBrush(held.PenColor)
+                g.DrawString(held.Details(0), ink, brush, 4, 4)
             End Using
             Dim y As Single = 40
             If held.ShowName Then
